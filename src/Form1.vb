@@ -117,6 +117,8 @@ Public Class Form1
     End Sub
 
     Private Sub ListView2_AfterLabelEdit(sender As Object, e As LabelEditEventArgs) Handles ListView2.AfterLabelEdit
+        ' The item's Text takes the new label only after this event; FiRename reads it from there.
+        If e.Label IsNot Nothing Then ListView2.FocusedItem.Text = e.Label
         Call FiRename()
 
 
@@ -148,12 +150,13 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This reloads the listing of "/" over the existing connection. No Connect call is made here,
-    ''' so fc must still be connected.
+    ''' This makes "/" the working directory and reloads its listing over the existing connection.
+    ''' No Connect call is made here, so fc must still be connected.
     ''' </summary>
     Private Sub MenuItem3_Click(sender As Object, e As EventArgs) Handles MenuItem3.Click
         '//RECONNECT
         ListBox1.Items.Add("Reconnecting...")
+        fc.SetWorkingDirectory("/")
 
         ListView2.Items.Clear()
 
@@ -218,8 +221,7 @@ Public Class Form1
         ListView2.Items.Clear()
 
 
-        ' After a delete, the list is rebuilt from "/" and not from the working directory.
-        Dim fifo = fc.GetListing("/")
+        Dim fifo = fc.GetListing(fc.GetWorkingDirectory + "/")
         Dim zz As Integer = 0
 
 
@@ -433,7 +435,7 @@ Public Class Form1
         fc.UploadFile((DirListBox1.Path & "\" & FileListBox1.FileName), fc.GetWorkingDirectory + "/" + FileListBox1.FileName, FTPLib.FtpRemoteExists.Overwrite, False, FTPLib.FtpVerify.None, progress)
         ListView2.Items.Clear()
 
-        ' Rebuilds from the working directory; no ".." row is added after this refresh.
+        ' Rebuilds from the working directory.
         Dim fifo = fc.GetListing(fc.GetWorkingDirectory + "/")
         Dim zz As Integer = 0
 
@@ -473,6 +475,7 @@ Public Class Form1
             If item.Text.Contains(".aspx") Then item.ImageIndex = 0
             If item.Text.Contains(".jar") Then item.ImageIndex = 0
         Next
+        ListView2.Items.Add("..")
 
 
     End Sub
