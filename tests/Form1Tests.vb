@@ -10,6 +10,7 @@ Public Class Form1Tests
         Dim f = Connect()
         Assert.Equal("..", f.ListView2.Items(0).Text)
         Assert.Equal("5", Row(f, "listed.txt").SubItems(1).Text)
+        Assert.Equal("Connecting to 127.0.0.1...", f.ListBox1.Items(0))
         Assert.Equal("Connected Successfully !!!", f.ListBox1.Items(3))
     End Sub
 
