@@ -11,7 +11,8 @@ Public Class rename
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
             Dim item = Form1.ListView2.FocusedItem
-            Form1.fc.Rename(Form1.fc.GetWorkingDirectory + "/" + item.Text, Form1.fc.GetWorkingDirectory + "/" + TextBox1.Text)
+            Dim folder = Form1.fc.GetWorkingDirectory + "/"
+            Form1.fc.Rename(folder + item.Text, folder + TextBox1.Text)
             item.Text = TextBox1.Text
         Catch ex As Exception
             Form1.ListBox1.Items.Add("Error :" + ex.Message)

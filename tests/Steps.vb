@@ -4,7 +4,7 @@
 Public Class FtpServer
     Implements IDisposable
 
-    Public Shared Root As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    Public Shared Root As String = NewFolder()
     Public Shared Port As Integer
     Private ReadOnly server As Process
 
