@@ -64,7 +64,9 @@ Public Class Form1
             ' This is the up-one-level row. ListView2_DoubleClick matches it by exact text, so its
             ' position in the list does not matter.
             ListView2.Items.Add("..")
-            ' The first listing is always of "/", whatever the server's initial directory is.
+            ' The first listing is always of "/", whatever the server's initial directory is, and
+            ' "/" becomes the working directory that the other handlers join names to.
+            fc.SetWorkingDirectory("/")
             Dim fifo = fc.GetListing("/")
 
             ' With an empty listing, Length is 0, so 0 To -1 runs no iterations and only ".."

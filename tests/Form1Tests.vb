@@ -15,6 +15,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub AUserWhoStartsInAHomeFolderWorksAtTheListedRoot()
+        Dim top = Put("top.txt", "x")
+        Dim f = Connect(user:="home")
+        Row(f, "top.txt")
+        f.Button4.PerformClick()
+        Assert.False(File.Exists(top))
+    End Sub
+
+    <Fact>
     Public Sub PortThatIsNoNumberIsLoggedAndListsNothing()
         Dim f = Connect("abc")
         Assert.StartsWith("Error :", CStr(f.ListBox1.Items(3)))

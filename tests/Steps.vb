@@ -1,8 +1,20 @@
 ''' <summary>
-''' One pyftpdlib server on a free loopback port over a temporary folder, for all the tests.
+''' One pyftpdlib server on a free loopback port over a temporary folder, for all the tests. User
+''' "user" starts in "/", and user "home" in "/home", as on a server whose users start in their
+''' home folder; both have the password "pass".
 ''' </summary>
 Public Class FtpServer
     Implements IDisposable
+
+    Private Const Script = "import sys
+from pyftpdlib import authorizers, handlers, servers
+users = authorizers.DummyAuthorizer()
+for name in ('user', 'home'): users.add_user(name, 'pass', sys.argv[2], perm='elradfmwMT')
+class Handler(handlers.FTPHandler):
+    authorizer = users
+    def on_login(self, name):
+        if name == 'home': self.fs.cwd = '/home'
+servers.FTPServer(('127.0.0.1', int(sys.argv[1])), Handler).serve_forever()"
 
     Public Shared Root As String = NewFolder()
     Public Shared Port As Integer
@@ -13,7 +25,10 @@ Public Class FtpServer
         probe.Start()
         Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
-        server = Process.Start("/bin/sh", $"-c ""exec /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p {Port} -w -d {Root} -u user -P pass 2>/dev/null""")
+        Directory.CreateDirectory(Path.Combine(Root, "home"))
+        server = Process.Start(New ProcessStartInfo("/bin/sh", $"-c ""exec /usr/bin/python3 - {Port} {Root} 2>/dev/null""") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        server.StandardInput.Write(Script)
+        server.StandardInput.Close()
         For tries = 1 To 100
             Try
                 Using New Net.Sockets.TcpClient("127.0.0.1", Port)
@@ -46,13 +61,13 @@ Module Steps
     End Function
 
     ''' <summary>Closes every open form, fills Form2 and clicks Connect; returns the Form1 it opened.</summary>
-    Function Connect(Optional port As String = Nothing) As MyFTP.Form1
+    Function Connect(Optional port As String = Nothing, Optional user As String = "user") As MyFTP.Form1
         For Each open In Application.OpenForms.Cast(Of Form)().ToList()
             open.Close()
         Next
         Dim f2 = Forms.Form2
         f2.TextBox1.Text = "127.0.0.1"
-        f2.TextBox2.Text = "user"
+        f2.TextBox2.Text = user
         f2.TextBox3.Text = "pass"
         f2.TextBox4.Text = If(port, CStr(FtpServer.Port))
         f2.Show()
