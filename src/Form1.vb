@@ -369,9 +369,9 @@ Public Class Form1
                 edve.Show()
             Else
 
-                ' The target is "../" + working directory + "/" + name, so entering "docs" from
-                ' "/pub" asks for "..//pub/docs".
-                fc.SetWorkingDirectory("../" + fc.GetWorkingDirectory + "/" + ListView2.FocusedItem.Text)
+                ' The target is working directory + "/" + name, so entering "docs" from "/pub" asks
+                ' for "/pub/docs".
+                fc.SetWorkingDirectory(fc.GetWorkingDirectory + "/" + ListView2.FocusedItem.Text)
 
                 ListView2.Items.Clear()
 

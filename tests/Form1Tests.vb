@@ -31,17 +31,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickEntersAFolderAndDotDotGoesBack()
-        Put("browse/inner.txt", "x")
+    Public Sub DoubleClickEntersFoldersAndDotDotGoesBack()
+        Put("browse/deeper/deepest/inner.txt", "x")
         Dim f = Connect()
-        Row(f, "browse")
-        Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
-        Assert.Equal("/browse", f.fc.GetWorkingDirectory)
+        For Each folder In {"browse", "deeper", "deepest"}
+            Row(f, folder)
+            Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
+        Next
+        Assert.Equal("/browse/deeper/deepest", f.fc.GetWorkingDirectory)
         Row(f, "inner.txt")
         Row(f, "..")
         Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
-        Assert.Equal("/", f.fc.GetWorkingDirectory)
-        Row(f, "browse")
+        Assert.Equal("/browse/deeper", f.fc.GetWorkingDirectory)
+        Row(f, "deepest")
     End Sub
 
     <Fact>
