@@ -428,13 +428,13 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The local file is DirListBox1.Path plus FileListBox1.FileName. FileListBox1.Path follows
-    ''' DirListBox1.Path only through DirListBox1_DoubleClick, so both must show the same folder. A
-    ''' remote file with the same name is overwritten, and no verification follows the transfer.
+    ''' The local file is FileListBox1.Path plus FileListBox1.FileName, the folder and file that the
+    ''' file list shows, even when DirListBox1 has moved on. A remote file with the same name is
+    ''' overwritten, and no verification follows the transfer.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         '//UPLOAD FILE
-        fc.UploadFile((DirListBox1.Path & "\" & FileListBox1.FileName), fc.GetWorkingDirectory + "/" + FileListBox1.FileName, FTPLib.FtpRemoteExists.Overwrite, False, FTPLib.FtpVerify.None, progress)
+        fc.UploadFile((FileListBox1.Path & "\" & FileListBox1.FileName), fc.GetWorkingDirectory + "/" + FileListBox1.FileName, FTPLib.FtpRemoteExists.Overwrite, False, FTPLib.FtpVerify.None, progress)
         ListView2.Items.Clear()
 
         ' Rebuilds from the working directory.

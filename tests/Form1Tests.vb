@@ -54,6 +54,8 @@ Public Class Form1Tests
         f.DirListBox1.Path = local
         Raise(f.DirListBox1, "OnDoubleClick", EventArgs.Empty)
         f.FileListBox1.SelectedItem = "up.txt"
+        ' Choosing a drive moves the folder list on; the file list keeps the folder it shows.
+        Raise(f.DriveListBox1, "OnSelectedIndexChanged", EventArgs.Empty)
         f.Button1.PerformClick()
         Assert.Equal("uploaded", File.ReadAllText(Path.Combine(FtpServer.Root, "up.txt")))
         Assert.Equal(100, f.ProgressBar1.Value)
