@@ -217,6 +217,7 @@ Public Class Form1
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         '//DELETE FILE
+        If ListView2.FocusedItem Is Nothing Then Exit Sub
         ListBox1.Items.Add("Deleting " + ListView2.FocusedItem.Text + "...")
         fc.DeleteFile(fc.GetWorkingDirectory + "/" + ListView2.FocusedItem.Text)
 
@@ -488,6 +489,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         '//DOWNLOAD FILE
+        If ListView2.FocusedItem Is Nothing Then Exit Sub
         fc.DownloadFile(DirListBox1.Path + "\" + ListView2.FocusedItem.Text, fc.GetWorkingDirectory + "/" + ListView2.FocusedItem.Text, FTPLib.FtpLocalExists.Overwrite, FTPLib.FtpVerify.None, progress)
 
     End Sub

@@ -64,9 +64,12 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub DownloadSavesIntoTheLocalFolder()
-        Put("down.txt", "downloaded")
+        Put("dl/down.txt", "downloaded")
         Dim f = Connect()
         f.DirListBox1.Path = NewFolder()
+        Row(f, "dl")
+        Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
+        f.Button2.PerformClick()
         Row(f, "down.txt")
         f.Button2.PerformClick()
         Assert.Equal("downloaded", File.ReadAllText(Path.Combine(f.DirListBox1.Path, "down.txt")))
@@ -79,6 +82,7 @@ Public Class Form1Tests
         Dim f = Connect()
         Row(f, "del")
         Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
+        f.Button4.PerformClick()
         Row(f, "gone.txt")
         f.Button4.PerformClick()
         Assert.False(File.Exists(gone))
