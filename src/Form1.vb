@@ -3,7 +3,7 @@ Public Class Form1
     ''' One FtpClient per form. Every call on it is made from a UI event handler, so the form waits
     ''' on each one.
     ''' </summary>
-    Public fc As New FTPLib.FtpClient
+    Public fc As New FluentFTP.FtpClient
     ''' <summary>
     ''' Holds the name captured in BeforeLabelEdit, which FiRename uses as the source path.
     ''' </summary>
@@ -26,7 +26,7 @@ Public Class Form1
     ''' ArgumentOutOfRangeException when Value falls outside Minimum to Maximum, so the reported
     ''' progress must stay within the bar's range.
     ''' </summary>
-    Public progress As New Action(Of FTPLib.FtpProgress)(Sub(p)
+    Public progress As New Action(Of FluentFTP.FtpProgress)(Sub(p)
 
 
                                                              ProgressBar1.Value = CInt(p.Progress)
@@ -54,7 +54,7 @@ Public Class Form1
             fc.Port = CInt(Form2.TextBox4.Text)
             fc.ConnectTimeout = CInt(Form2.TextBox5.Text)
             If Form2.CheckBox1.Checked = True Then
-                fc.EncryptionMode = FTPLib.FtpEncryptionMode.Explicit
+                fc.EncryptionMode = FluentFTP.FtpEncryptionMode.Explicit
                 fc.ValidateAnyCertificate = False
             End If
 
@@ -435,7 +435,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         '//UPLOAD FILE
-        fc.UploadFile((FileListBox1.Path & "\" & FileListBox1.FileName), fc.GetWorkingDirectory + "/" + FileListBox1.FileName, FTPLib.FtpRemoteExists.Overwrite, False, FTPLib.FtpVerify.None, progress)
+        fc.UploadFile((FileListBox1.Path & "\" & FileListBox1.FileName), fc.GetWorkingDirectory + "/" + FileListBox1.FileName, FluentFTP.FtpRemoteExists.Overwrite, False, FluentFTP.FtpVerify.None, progress)
         ListView2.Items.Clear()
 
         ' Rebuilds from the working directory.
@@ -490,7 +490,7 @@ Public Class Form1
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         '//DOWNLOAD FILE
         If ListView2.FocusedItem Is Nothing Then Exit Sub
-        fc.DownloadFile(DirListBox1.Path + "\" + ListView2.FocusedItem.Text, fc.GetWorkingDirectory + "/" + ListView2.FocusedItem.Text, FTPLib.FtpLocalExists.Overwrite, FTPLib.FtpVerify.None, progress)
+        fc.DownloadFile(DirListBox1.Path + "\" + ListView2.FocusedItem.Text, fc.GetWorkingDirectory + "/" + ListView2.FocusedItem.Text, FluentFTP.FtpLocalExists.Overwrite, FluentFTP.FtpVerify.None, progress)
 
     End Sub
 

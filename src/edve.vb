@@ -22,7 +22,7 @@ Public Class edve
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
-            Form1.fc.Upload(System.Text.Encoding.UTF8.GetBytes(TextBox1.Text), path, FTPLib.FtpRemoteExists.Overwrite)
+            Form1.fc.Upload(System.Text.Encoding.UTF8.GetBytes(TextBox1.Text), path, FluentFTP.FtpRemoteExists.Overwrite)
         Catch ex As Exception
             Form1.ListBox1.Items.Add("Error :" + ex.Message)
         End Try
