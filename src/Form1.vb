@@ -67,12 +67,12 @@ Public Class Form1
             ' The first listing is always of "/", whatever the server's initial directory is, and
             ' "/" becomes the working directory that the other handlers join names to.
             fc.SetWorkingDirectory("/")
-            Dim fifo = fc.GetListing("/")
+            Dim listing = fc.GetListing("/")
 
             ' With an empty listing, Length is 0, so 0 To -1 runs no iterations and only ".."
             ' remains.
-            For zz As Integer = 0 To fifo.Length - 1
-                Dim item = fifo(zz)
+            For zz As Integer = 0 To listing.Length - 1
+                Dim item = listing(zz)
                 Dim subItems = New String() {
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
@@ -163,12 +163,12 @@ Public Class Form1
         ListView2.Items.Clear()
 
 
-        Dim fifo = fc.GetListing("/")
+        Dim listing = fc.GetListing("/")
         Dim zz As Integer = 0
 
         ListView2.Items.Add("..")
-        While zz < fifo.Length
-            Dim item = fifo(zz)
+        While zz < listing.Length
+            Dim item = listing(zz)
             Dim subItems = New String() {
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
@@ -224,12 +224,12 @@ Public Class Form1
         ListView2.Items.Clear()
 
 
-        Dim fifo = fc.GetListing(fc.GetWorkingDirectory + "/")
+        Dim listing = fc.GetListing(fc.GetWorkingDirectory + "/")
         Dim zz As Integer = 0
 
 
-        While zz < fifo.Length
-            Dim item = fifo(zz)
+        While zz < listing.Length
+            Dim item = listing(zz)
             Dim subItems = New String() {
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
@@ -321,13 +321,13 @@ Public Class Form1
 
                 ListView2.Items.Clear()
 
-                Dim fifo = fc.GetListing(fc.GetWorkingDirectory)
+                Dim listing = fc.GetListing(fc.GetWorkingDirectory)
                 Dim zz As Integer = 0
 
-                While zz < fifo.Length
+                While zz < listing.Length
 
 
-                    Dim item = fifo(zz)
+                    Dim item = listing(zz)
                     Dim subItems = New String() {
                     String.Format("{0}", item.Size),
                     String.Format("{0}", item.Chmod)
@@ -376,13 +376,13 @@ Public Class Form1
 
                 ListView2.Items.Clear()
 
-                Dim fifo = fc.GetListing(fc.GetWorkingDirectory + "/")
+                Dim listing = fc.GetListing(fc.GetWorkingDirectory + "/")
                 Dim zz As Integer = 0
 
-                While zz < fifo.Length
+                While zz < listing.Length
 
 
-                    Dim item = fifo(zz)
+                    Dim item = listing(zz)
                     Dim subItems = New String() {
                     String.Format("{0}", item.Size),
                     String.Format("{0}", item.Chmod)
@@ -439,12 +439,12 @@ Public Class Form1
         ListView2.Items.Clear()
 
         ' Rebuilds from the working directory.
-        Dim fifo = fc.GetListing(fc.GetWorkingDirectory + "/")
+        Dim listing = fc.GetListing(fc.GetWorkingDirectory + "/")
         Dim zz As Integer = 0
 
 
-        While zz < fifo.Length
-            Dim item = fifo(zz)
+        While zz < listing.Length
+            Dim item = listing(zz)
             Dim subItems = New String() {
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
