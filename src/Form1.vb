@@ -84,8 +84,6 @@ Public Class Form1
             ' On first load every row, ".." included, gets image 1; the extension-based icon rule
             ' of the other refreshes is not applied here.
             For Each folder As ListViewItem In ListView2.Items
-                Dim children As Boolean = False
-                Dim match As Boolean = True
 
                 folder.ImageIndex = 1
             Next
