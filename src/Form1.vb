@@ -79,7 +79,7 @@ Public Class Form1
                 }
                 ' Each row fills name, size and permissions in the first three columns; the fourth
                 ' column gets no subitem.
-                ListView2.Items.Add(String.Format("{0}", (item.Name))).SubItems.AddRange(subItems)
+                ListView2.Items.Add(item.Name).SubItems.AddRange(subItems)
             Next
             ' On first load every row, ".." included, gets image 1; the extension-based icon rule
             ' of the other refreshes is not applied here.
@@ -171,7 +171,7 @@ Public Class Form1
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
                 }
-            ListView2.Items.Add(String.Format("{0}", (item.Name))).SubItems.AddRange(subItems)
+            ListView2.Items.Add(item.Name).SubItems.AddRange(subItems)
             zz += 1
         End While
         ' Icon rule: the first test sets 0 for ".html" and 1 otherwise, and every later test can
@@ -232,7 +232,7 @@ Public Class Form1
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
                 }
-            ListView2.Items.Add(String.Format("{0}", (item.Name))).SubItems.AddRange(subItems)
+            ListView2.Items.Add(item.Name).SubItems.AddRange(subItems)
             zz += 1
         End While
         For Each item As ListViewItem In ListView2.Items
@@ -330,7 +330,7 @@ Public Class Form1
                     String.Format("{0}", item.Size),
                     String.Format("{0}", item.Chmod)
                     }
-                    ListView2.Items.Add(String.Format("{0}", (item.Name))).SubItems.AddRange(subItems)
+                    ListView2.Items.Add(item.Name).SubItems.AddRange(subItems)
 
 
                     zz += 1
@@ -385,7 +385,7 @@ Public Class Form1
                     String.Format("{0}", item.Size),
                     String.Format("{0}", item.Chmod)
                     }
-                    ListView2.Items.Add(String.Format("{0}", (item.Name))).SubItems.AddRange(subItems)
+                    ListView2.Items.Add(item.Name).SubItems.AddRange(subItems)
 
 
                     zz += 1
@@ -447,7 +447,7 @@ Public Class Form1
                 String.Format("{0}", item.Size),
                 String.Format("{0}", item.Chmod)
                 }
-            ListView2.Items.Add(String.Format("{0}", (item.Name))).SubItems.AddRange(subItems)
+            ListView2.Items.Add(item.Name).SubItems.AddRange(subItems)
             zz += 1
         End While
 
