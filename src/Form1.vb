@@ -273,8 +273,8 @@ Public Class Form1
     End Sub
 
     Private Sub MenuItem9_Click(sender As Object, e As EventArgs) Handles MenuItem9.Click
-        Dim ssl As New SelectLanguage
-        ssl.Show()
+        Dim languageForm As New SelectLanguage
+        languageForm.Show()
 
     End Sub
 

@@ -111,9 +111,9 @@ Public Class FormsTests
 
     ''' <summary>Picks a language in SelectLanguage, as Form1's Language menu opens it.</summary>
     Private Sub Choose(index As Integer)
-        Dim ssl As New MyFTP.SelectLanguage
-        ssl.Show()
-        ssl.ListBox1.SelectedIndex = index
-        ssl.Button1.PerformClick()
+        Dim languageForm As New MyFTP.SelectLanguage
+        languageForm.Show()
+        languageForm.ListBox1.SelectedIndex = index
+        languageForm.Button1.PerformClick()
     End Sub
 End Class
